@@ -85,11 +85,11 @@ Public Class mainForm
             xmlFileDataNew += xmlFileData.Substring(xmlFileData.IndexOf(findstring5), Len(xmlFileData) - xmlFileData.IndexOf(findstring5))
             ' A second pass splits the rebuilt text around the MaxLodScale value and keeps
             ' everything except that value.
-            xmlFileDataTop = xmlFileDataNew.Substring(0, xmlFileDataNew.IndexOf(findstring6) + findstring6.Length)
+            Dim xmlFileDataMaxLodTop As String = xmlFileDataNew.Substring(0, xmlFileDataNew.IndexOf(findstring6) + findstring6.Length)
             maxlodscaleS = tbMLS.Text
             xmlFileDataBottom = xmlFileDataNew.Substring(xmlFileDataNew.IndexOf(findstring7), Len(xmlFileDataNew) - xmlFileDataNew.IndexOf(findstring7))
             xmlFileDataNew = ""
-            xmlFileDataNew = xmlFileDataTop
+            xmlFileDataNew = xmlFileDataMaxLodTop
             xmlFileDataNew += maxlodscaleS
             xmlFileDataNew += xmlFileDataBottom
             Dim writer As StreamWriter

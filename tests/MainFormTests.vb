@@ -82,6 +82,18 @@ Public Class MainFormTests
         Assert.Equal(Settings("-1.200000", "0.500000", "2.000000", "0", "3.000000"), File.ReadAllText(SettingsFile))
     End Sub
 
+    <Fact>
+    Public Sub EveryChangeInOneSessionWritesTheLatestValues()
+        WriteSettings("1.000000", "0.000000", "0.000000", "1", "0.000000")
+        Using form = ShowForm()
+            Slide(form, 5, 5, 5, 2, 5)
+            form.btnChange.PerformClick()
+            Slide(form, -12, 3, -4, 3, 11)
+            form.btnChange.PerformClick()
+        End Using
+        Assert.Equal(Settings("-1.200000", "0.300000", "-0.400000", "3", "1.100000"), File.ReadAllText(SettingsFile))
+    End Sub
+
     <Theory>
     <InlineData("Low", 0, 0, 0, 1, 0, "0.000000", "0.000000", "0.000000", "1", "0.000000")>
     <InlineData("Lowest", -20, -20, 0, 0, 0, "-2.000000", "-2.000000", "0.000000", "0", "0.000000")>
