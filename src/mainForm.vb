@@ -50,14 +50,13 @@ Public Class mainForm
     End Function
 
     ''' <summary>
-    ''' Returns "" when nothing matches. Every match is appended, so the result is a single path
-    ''' only when exactly one file matches.
+    ''' Returns "" when nothing matches, else the first match.
     ''' </summary>
     Function DirSearchFile(ByVal sDir As String, ByVal FileName As String)
         Dim findfile As String = ""
         For Each files In My.Computer.FileSystem.GetFiles _
             (sDir, Microsoft.VisualBasic.FileIO.SearchOption.SearchAllSubDirectories, FileName)
-            findfile = findfile + files
+            If findfile = "" Then findfile = files
         Next
         Return findfile
     End Function
@@ -130,15 +129,15 @@ Public Class mainForm
             ' Sliders store tenths, so "1.000000" becomes 10. The sLS range of -20..20 means
             ' -2.0..2.0. A value outside the range throws, and a value finer than a tenth is
             ' rounded to the slider step.
-            sLS.Value = CDbl(lodscale) * 10
+            sLS.Value = Double.Parse(lodscale, Globalization.CultureInfo.InvariantCulture) * 10
 
             tbLS.Text = lodscale.ToString
 
-            sPLB.Value = CDbl(pedlodbias) * 10
+            sPLB.Value = Double.Parse(pedlodbias, Globalization.CultureInfo.InvariantCulture) * 10
 
             tbPLB.Text = pedlodbias.ToString
 
-            sVLB.Value = CDbl(vehiclelodbias) * 10
+            sVLB.Value = Double.Parse(vehiclelodbias, Globalization.CultureInfo.InvariantCulture) * 10
 
             tbVLB.Text = vehiclelodbias.ToString
 
@@ -147,7 +146,7 @@ Public Class mainForm
 
             tbSQ.Text = shadowquality.ToString
 
-            sMLS.Value = CDbl(maxlodscale) * 10
+            sMLS.Value = Double.Parse(maxlodscale, Globalization.CultureInfo.InvariantCulture) * 10
 
             tbMLS.Text = maxlodscale.ToString
 
@@ -163,7 +162,7 @@ Public Class mainForm
         Dim tblsvalue As Double = sLS.Value / 10
         ' Slider value 15 gives 1.5 and is written as "1.500000". The rightmost 0 sets six decimal
         ' places, which matches the file's format.
-        tbLS.Text = Format(tblsvalue, "0.#00000")
+        tbLS.Text = tblsvalue.ToString("0.#00000", Globalization.CultureInfo.InvariantCulture)
     End Sub
 
     Private Sub tbLS_TextChanged(sender As Object, e As EventArgs) Handles tbLS.TextChanged
@@ -172,7 +171,7 @@ Public Class mainForm
 
     Private Sub sPLB_Scroll(sender As Object, e As EventArgs) Handles sPLB.Scroll
         Dim tbplsvalue As Double = sPLB.Value / 10
-        tbPLB.Text = Format(tbplsvalue, "0.#00000")
+        tbPLB.Text = tbplsvalue.ToString("0.#00000", Globalization.CultureInfo.InvariantCulture)
     End Sub
 
     Private Sub tbPLB_TextChanged(sender As Object, e As EventArgs) Handles tbPLB.TextChanged
@@ -181,7 +180,7 @@ Public Class mainForm
 
     Private Sub sVLB_Scroll(sender As Object, e As EventArgs) Handles sVLB.Scroll
         Dim tbvlsvalue As Double = sVLB.Value / 10
-        tbVLB.Text = Format(tbvlsvalue, "0.#00000")
+        tbVLB.Text = tbvlsvalue.ToString("0.#00000", Globalization.CultureInfo.InvariantCulture)
     End Sub
 
     Private Sub tbVLB_TextChanged(sender As Object, e As EventArgs) Handles tbVLB.TextChanged
@@ -198,7 +197,7 @@ Public Class mainForm
 
     Private Sub sMLS_Scroll(sender As Object, e As EventArgs) Handles sMLS.Scroll
         Dim tbmlsvalue As Double = sMLS.Value / 10
-        tbMLS.Text = Format(tbmlsvalue, "0.#00000")
+        tbMLS.Text = tbmlsvalue.ToString("0.#00000", Globalization.CultureInfo.InvariantCulture)
     End Sub
 
     Private Sub tbMLS_TextChanged(sender As Object, e As EventArgs) Handles tbMLS.TextChanged
@@ -206,16 +205,15 @@ Public Class mainForm
     End Sub
 
     Private Sub LowToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LowToolStripMenuItem.Click
-        ' The string is converted to the integer 0.
-        sLS.Value = "0.000000"
+        sLS.Value = 0
         tbLS.Text = "0.000000"
-        sPLB.Value = "0.000000"
+        sPLB.Value = 0
         tbPLB.Text = "0.000000"
-        sVLB.Value = "0.000000"
+        sVLB.Value = 0
         tbVLB.Text = "0.000000"
         sSQ.Value = "1"
         tbSQ.Text = "1"
-        sMLS.Value = "0.000000"
+        sMLS.Value = 0
         tbMLS.Text = "0.000000"
     End Sub
 
@@ -223,14 +221,14 @@ Public Class mainForm
         sLS.Value = "-20"
         ' The leading # drops the integer digit only for values between -1 and 1. Here -20 / 10
         ' gives "-2.000000".
-        tbLS.Text = Format(sLS.Value / 10, "#.#00000")
+        tbLS.Text = (sLS.Value / 10).ToString("#.#00000", Globalization.CultureInfo.InvariantCulture)
         sPLB.Value = "-20"
-        tbPLB.Text = Format(sPLB.Value / 10, "#.#00000")
-        sVLB.Value = "0.000000"
+        tbPLB.Text = (sPLB.Value / 10).ToString("#.#00000", Globalization.CultureInfo.InvariantCulture)
+        sVLB.Value = 0
         tbVLB.Text = "0.000000"
         sSQ.Value = "0"
         tbSQ.Text = "0"
-        sMLS.Value = "0.000000"
+        sMLS.Value = 0
         tbMLS.Text = "0.000000"
     End Sub
 

@@ -1,6 +1,13 @@
 ' Drives the real mainForm through its controls. The Documents folder is the test process's HOME,
 ' which the README's test command makes throwaway, so settings.xml here is the tests' own.
 Public Class MainFormTests
+    Implements IDisposable
+
+    ' A test may run the form under another culture; each test ends in the one it began with.
+    ReadOnly StartCulture As Globalization.CultureInfo = Globalization.CultureInfo.CurrentCulture
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Globalization.CultureInfo.CurrentCulture = StartCulture
+    End Sub
 
     Shared ReadOnly GameDir As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Rockstar Games", "GTA V")
     Shared ReadOnly SettingsFile As String = Path.Combine(GameDir, "settings.xml")
@@ -72,8 +79,12 @@ Public Class MainFormTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub ChangeWritesTheNewValuesAndKeepsEveryOtherByte()
+    ' The file is dot-decimal whatever the user's culture; fr-FR writes a comma and reads no dot.
+    <Theory>
+    <InlineData("en-US")>
+    <InlineData("fr-FR")>
+    Public Sub ChangeWritesTheNewValuesAndKeepsEveryOtherByte(culture As String)
+        Globalization.CultureInfo.CurrentCulture = New Globalization.CultureInfo(culture)
         WriteSettings("1.000000", "0.000000", "0.000000", "1", "0.000000")
         Using form = ShowForm()
             Slide(form, -12, 5, 20, 0, 30)
@@ -95,9 +106,11 @@ Public Class MainFormTests
     End Sub
 
     <Theory>
-    <InlineData("Low", 0, 0, 0, 1, 0, "0.000000", "0.000000", "0.000000", "1", "0.000000")>
-    <InlineData("Lowest", -20, -20, 0, 0, 0, "-2.000000", "-2.000000", "0.000000", "0", "0.000000")>
-    Public Sub PresetSetsSlidersAndBoxesAndChangeWritesThem(preset As String, ls As Integer, plb As Integer, vlb As Integer, sq As Integer, mls As Integer, ParamArray boxValues As String())
+    <InlineData("en-US", "Low", 0, 0, 0, 1, 0, "0.000000", "0.000000", "0.000000", "1", "0.000000")>
+    <InlineData("en-US", "Lowest", -20, -20, 0, 0, 0, "-2.000000", "-2.000000", "0.000000", "0", "0.000000")>
+    <InlineData("fr-FR", "Lowest", -20, -20, 0, 0, 0, "-2.000000", "-2.000000", "0.000000", "0", "0.000000")>
+    Public Sub PresetSetsSlidersAndBoxesAndChangeWritesThem(culture As String, preset As String, ls As Integer, plb As Integer, vlb As Integer, sq As Integer, mls As Integer, ParamArray boxValues As String())
+        Globalization.CultureInfo.CurrentCulture = New Globalization.CultureInfo(culture)
         WriteSettings("1.000000", "1.000000", "1.000000", "2", "1.000000")
         Using form = ShowForm()
             form.OptionsToolStripMenuItem.DropDownItems(preset & "ToolStripMenuItem").PerformClick()
