@@ -211,22 +211,22 @@ Public Class mainForm
         tbPLB.Text = "0.000000"
         sVLB.Value = 0
         tbVLB.Text = "0.000000"
-        sSQ.Value = "1"
+        sSQ.Value = 1
         tbSQ.Text = "1"
         sMLS.Value = 0
         tbMLS.Text = "0.000000"
     End Sub
 
     Private Sub LowestToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LowestToolStripMenuItem.Click
-        sLS.Value = "-20"
+        sLS.Value = -20
         ' The leading # drops the integer digit only for values between -1 and 1. Here -20 / 10
         ' gives "-2.000000".
         tbLS.Text = (sLS.Value / 10).ToString("#.#00000", Globalization.CultureInfo.InvariantCulture)
-        sPLB.Value = "-20"
+        sPLB.Value = -20
         tbPLB.Text = (sPLB.Value / 10).ToString("#.#00000", Globalization.CultureInfo.InvariantCulture)
         sVLB.Value = 0
         tbVLB.Text = "0.000000"
-        sSQ.Value = "0"
+        sSQ.Value = 0
         tbSQ.Text = "0"
         sMLS.Value = 0
         tbMLS.Text = "0.000000"
