@@ -131,24 +131,24 @@ Public Class mainForm
             ' rounded to the slider step.
             sLS.Value = Double.Parse(lodscale, Globalization.CultureInfo.InvariantCulture) * 10
 
-            tbLS.Text = lodscale.ToString
+            tbLS.Text = lodscale
 
             sPLB.Value = Double.Parse(pedlodbias, Globalization.CultureInfo.InvariantCulture) * 10
 
-            tbPLB.Text = pedlodbias.ToString
+            tbPLB.Text = pedlodbias
 
             sVLB.Value = Double.Parse(vehiclelodbias, Globalization.CultureInfo.InvariantCulture) * 10
 
-            tbVLB.Text = vehiclelodbias.ToString
+            tbVLB.Text = vehiclelodbias
 
             ' Shadow quality is a whole number from 0 to 3 and is not scaled.
             sSQ.Value = shadowquality
 
-            tbSQ.Text = shadowquality.ToString
+            tbSQ.Text = shadowquality
 
             sMLS.Value = Double.Parse(maxlodscale, Globalization.CultureInfo.InvariantCulture) * 10
 
-            tbMLS.Text = maxlodscale.ToString
+            tbMLS.Text = maxlodscale
 
         Else
             MsgBox(FileName + " not found.")
