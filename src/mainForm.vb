@@ -87,7 +87,6 @@ Public Class mainForm
             Dim xmlFileDataMaxLodTop As String = xmlFileDataNew.Substring(0, xmlFileDataNew.IndexOf(findstring6) + findstring6.Length)
             maxlodscaleS = tbMLS.Text
             xmlFileDataBottom = xmlFileDataNew.Substring(xmlFileDataNew.IndexOf(findstring7), Len(xmlFileDataNew) - xmlFileDataNew.IndexOf(findstring7))
-            xmlFileDataNew = ""
             xmlFileDataNew = xmlFileDataMaxLodTop
             xmlFileDataNew += maxlodscaleS
             xmlFileDataNew += xmlFileDataBottom
