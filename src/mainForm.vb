@@ -169,8 +169,8 @@ Public Class mainForm
     End Sub
 
     Private Sub sPLB_Scroll(sender As Object, e As EventArgs) Handles sPLB.Scroll
-        Dim tbplsvalue As Double = sPLB.Value / 10
-        tbPLB.Text = tbplsvalue.ToString("0.#00000", Globalization.CultureInfo.InvariantCulture)
+        Dim tbplbvalue As Double = sPLB.Value / 10
+        tbPLB.Text = tbplbvalue.ToString("0.#00000", Globalization.CultureInfo.InvariantCulture)
     End Sub
 
     Private Sub tbPLB_TextChanged(sender As Object, e As EventArgs) Handles tbPLB.TextChanged
@@ -178,8 +178,8 @@ Public Class mainForm
     End Sub
 
     Private Sub sVLB_Scroll(sender As Object, e As EventArgs) Handles sVLB.Scroll
-        Dim tbvlsvalue As Double = sVLB.Value / 10
-        tbVLB.Text = tbvlsvalue.ToString("0.#00000", Globalization.CultureInfo.InvariantCulture)
+        Dim tbvlbvalue As Double = sVLB.Value / 10
+        tbVLB.Text = tbvlbvalue.ToString("0.#00000", Globalization.CultureInfo.InvariantCulture)
     End Sub
 
     Private Sub tbVLB_TextChanged(sender As Object, e As EventArgs) Handles tbVLB.TextChanged
