@@ -6,18 +6,18 @@ Public Class mainForm
     Dim FilePath As String = ""
     Dim xmlFileData As String = ""
     Dim xmlFileDataNew As String = ""
-    Dim findstring1 As String = "<LodScale value="+ chr(34)
+    Dim findstring1 As String = "<LodScale value=" + Chr(34)
     ''' <summary>
     ''' Each closing marker holds the previous value's closing quote, " /&gt;", a CRLF, a four-space
     ''' indent and the next tag. So the file must keep these tags next to each other in this order
     ''' and layout, or IndexOf returns -1 and the Substring calls throw.
     ''' </summary>
-    Dim findstring2 As String = chr(34) + " />" + vbCrLf + "    <PedLodBias value=" + chr(34)
-    Dim findstring3 As String = chr(34) + " />" + vbCrLf + "    <VehicleLodBias value=" + chr(34)
-    Dim findstring4 As String = chr(34) + " />" + vbCrLf + "    <ShadowQuality value=" + chr(34)
-    Dim findstring5 As String = chr(34) + " />" + vbCrLf + "    <ReflectionQuality value=" + chr(34)
-    Dim findstring6 As String = "<MaxLodScale value=" + chr(34)
-    Dim findstring7 As String = chr(34) + " />" + vbCrLf + "    <MotionBlurStrength value=" + chr(34)
+    Dim findstring2 As String = Chr(34) + " />" + vbCrLf + "    <PedLodBias value=" + Chr(34)
+    Dim findstring3 As String = Chr(34) + " />" + vbCrLf + "    <VehicleLodBias value=" + Chr(34)
+    Dim findstring4 As String = Chr(34) + " />" + vbCrLf + "    <ShadowQuality value=" + Chr(34)
+    Dim findstring5 As String = Chr(34) + " />" + vbCrLf + "    <ReflectionQuality value=" + Chr(34)
+    Dim findstring6 As String = "<MaxLodScale value=" + Chr(34)
+    Dim findstring7 As String = Chr(34) + " />" + vbCrLf + "    <MotionBlurStrength value=" + Chr(34)
 
     Dim xmlFileDataTop As String = ""
     Dim xmlFileDataBottom As String = ""
